@@ -109,7 +109,7 @@ Public Class Main_Form
         Dim arrDirListOIF(64000) As String  'original item names (unsullied equivalent of above array)
         Dim counter, y As Integer
         Dim subfoldersize As Integer
-        Dim objectsize As Integer
+        Dim objectsize As Long
         Dim fileone As FileInfo
         Dim filesflagged As Boolean
         Dim newchildnode As TreeNode
@@ -360,7 +360,7 @@ L0:
         Dim accesstime As String
         Dim writetime As String
         Dim filename As String
-        Dim attributes As FileAttribute
+        Dim attributes As FileAttributes
         Dim pathandname As String
         n = Filelists.SelectedItem.ToString.LastIndexOf("   ")
         pathandname = Trim(Mid(Filelists.SelectedItem.ToString, n))
