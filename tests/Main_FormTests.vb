@@ -7,11 +7,7 @@ Public Class Main_FormTests
     Private form As Main_Form
 
     Public Sub New()
-        ' Each test starts as a first run, with no settings saved by the program.
-        Try
-            DeleteSetting("Spacehog")
-        Catch
-        End Try
+        ClearSettings()
         Directory.CreateDirectory(root)
     End Sub
 
@@ -19,6 +15,15 @@ Public Class Main_FormTests
         If Not form.IsDisposed Then form.Close()
         spacehogv01.My.MyProject.Forms.tree_view_form = Nothing
         Directory.Delete(root, True)
+        ClearSettings()
+    End Sub
+
+    ' Each test starts as a first run, and leaves no settings of its own behind.
+    Private Shared Sub ClearSettings()
+        Try
+            DeleteSetting("Spacehog")
+        Catch
+        End Try
     End Sub
 
     ' Makes a file of the given size in MB below the test folder; it is sparse, so a large one
