@@ -43,8 +43,7 @@ Public Class Main_FormTests
 
     ' Scans the test folder, as Find Spacehogs does, at the slider value given (always in MB).
     Private Sub Scan(Optional ByVal level As Integer = 1, Optional ByVal inGB As Boolean = False)
-        form.GB.Checked = inGB
-        form.MB.Checked = Not inGB
+        If inGB Then form.GB.Checked = True Else form.MB.Checked = True
         form.Spacehog_level.Value = level
         form.Starting_directory_location.Text = root & "\"
         form.Find_Spacehogs_button.PerformClick()
