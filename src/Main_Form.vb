@@ -85,10 +85,13 @@ Public Class Main_Form
     Private Sub Main_Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
         ' On Error Resume Next stops a failed settings write from blocking the form from closing.
-        SaveSetting("Spacehog", "User Settings", "mainwidth", Me.Width)
-        SaveSetting("Spacehog", "User Settings", "mainleft", Me.Left)
-        SaveSetting("Spacehog", "User Settings", "mainheight", Me.Height)
-        SaveSetting("Spacehog", "User Settings", "maintop", Me.Top)
+        ' A minimized window reports an off-screen place and its minimized size; RestoreBounds holds
+        ' the normal ones.
+        Dim savedbounds As Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        SaveSetting("Spacehog", "User Settings", "mainwidth", savedbounds.Width)
+        SaveSetting("Spacehog", "User Settings", "mainleft", savedbounds.Left)
+        SaveSetting("Spacehog", "User Settings", "mainheight", savedbounds.Height)
+        SaveSetting("Spacehog", "User Settings", "maintop", savedbounds.Top)
     End Sub
 
     Private Sub Main_Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -108,7 +111,7 @@ Public Class Main_Form
         Dim arrDirList(64000) As String  'array to hold directory list as we go along
         Dim arrDirListOIF(64000) As String  'original item names (unsullied equivalent of above array)
         Dim counter, y As Integer
-        Dim subfoldersize As Integer
+        Dim subfoldersize As Long
         Dim objectsize As Long
         Dim fileone As FileInfo
         Dim filesflagged As Boolean
@@ -259,8 +262,8 @@ L0:
             depth = -1
             Find_Spacehogs_button.Text = "Stop Search"
             tree_view_form.Detailtree.Nodes.Clear()  'clear whatever may currently be displayed in treeview control
-            ' The trailing "\" is dropped only for the root node label ("C:\" shows as "C:"); the
-            ' search itself still gets the text with the backslash.
+            ' The trailing "\" is dropped for the root node label ("C:\" shows as "C:"); the search
+            ' gets the name back with one "\", which a typed path may lack.
             If Mid(Starting_directory_location.Text, Len(Starting_directory_location.Text)) = "\" Then
                 directoryname = Mid(Starting_directory_location.Text, 1, Len(Starting_directory_location.Text) - 1)
             Else
@@ -269,7 +272,7 @@ L0:
             nodename = New TreeNode(directoryname)
             tree_view_form.Detailtree.Nodes.Add(nodename)
             ' The root node Tag receives the whole scan total in KB.
-            nodename.Tag = directorysearch(Starting_directory_location.Text, nodename)
+            nodename.Tag = directorysearch(directoryname & "\", nodename)
             Currently_scanning.Text = "Scan complete"
             Find_Spacehogs_button.Text = "Find Spacehogs"
         End If
@@ -347,7 +350,7 @@ L0:
         ShellExecute(IntPtr.Zero, Nothing, executeme, Nothing, Nothing, 1)
     End Sub
 
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As IntPtr, _
+    Private Declare Auto Function ShellExecute Lib "shell32.dll" (ByVal hwnd As IntPtr, _
     ByVal lpOperation As String, _
     ByVal lpFile As String, _
     ByVal lpParameters As String, _

@@ -121,6 +121,10 @@ Public Class Main_FormTests
         Assert.Equal(root, Tree.Text)
         Assert.Equal(5.5 * 1024, CDbl(Tree.Tag))
         Assert.Equal("File: clip.avi", Child(Tree, "sub").Nodes(0).Text)
+        ' A folder typed without the closing "\" is scanned the same.
+        form.Starting_directory_location.Text = root
+        form.Find_Spacehogs_button.PerformClick()
+        Assert.Equal({"2 MB    " & root & "\big.mp3", "3 MB    " & root & "\sub\clip.avi"}, form.Filelists.Items.Cast(Of String))
     End Sub
 
     <Fact>
@@ -205,6 +209,17 @@ Public Class Main_FormTests
         Assert.Equal({"3 GB    " & root & "\disk.iso"}, form.Filelists.Items.Cast(Of String))
         Assert.Equal({"3.88 GB    " & root & "\"}, form.directorylists.Items.Cast(Of String))
         Assert.Equal("3972 MB (3 GB)", form.totalmegabytes.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Totals_past_2_TB_take_in_every_directory()
+        MakeFile(1536 * 1024, "a", "one.iso")
+        MakeFile(1536 * 1024, "b", "two.iso")
+        Directory.CreateDirectory(Path.Combine(root, "c"))
+        Open()
+        Scan(10240, True)
+        Assert.Equal("3", form.Directory_counter.Text)
+        Assert.Equal(3.0 * 1024 * 1024 * 1024, CDbl(Tree.Tag))
     End Sub
 
     <Fact>
