@@ -34,7 +34,7 @@ Public Class Main_Form
         If MB.Checked = True Then
             spacehog_value.Text = Spacehog_level.Value & " MB "
         Else
-            spacehog_value.Text = CStr(Math.Round(Spacehog_level.Value / 1024, 3)) & " GB "
+            spacehog_value.Text = Math.Round(Spacehog_level.Value / 1024, 3) & " GB "
         End If
     End Sub
 
@@ -97,7 +97,7 @@ Public Class Main_Form
     Private Sub Main_Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         On Error Resume Next
         SaveSetting("Spacehog", "User Settings", "spacehog_level", Spacehog_level.Value)
-        SaveSetting("Spacehog", "User Settings", "MBselected", CStr(MB.Checked))
+        SaveSetting("Spacehog", "User Settings", "MBselected", MB.Checked)
         SaveSetting("Spacehog", "User Settings", "startingdirectory", Starting_directory_location.Text)
     End Sub
 
@@ -162,7 +162,7 @@ L0:
         On Error GoTo L1
         ' At this point subfoldersize covers only the files directly in this directory. The caller
         ' replaces this Tag with the full subtree total once the call returns.
-        parentnode.Tag = Math.Round(CDec(subfoldersize), 2)
+        parentnode.Tag = Math.Round(subfoldersize, 2)
         ' Because subdirectories are not added yet, a directory is listed only when its own files
         ' pass the limit, not when its subtree does.
         If subfoldersize > spacehogbytes.Text Then
@@ -180,7 +180,7 @@ L0:
             counter += 1
             ' Index 0 is never used; entries run from 1 to counter. The full path drives the
             ' recursion and the bare name labels the tree node.
-            arrDirList(counter) = CStr((startpoint & tempDir.Name))   'Updates an array of the contents of the
+            arrDirList(counter) = startpoint & tempDir.Name   'Updates an array of the contents of the
             arrDirListOIF(counter) = tempDir.Name
             'temp array at whatever the current directory is (or first time around starting directory)
         Next
@@ -284,7 +284,7 @@ L0:
 
     Private Sub Spacehog_level_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Spacehog_level.Scroll
         If GB.Checked = True Then
-            spacehog_value.Text = CStr(Math.Round(Spacehog_level.Value / 1024, 3)) & " GB "
+            spacehog_value.Text = Math.Round(Spacehog_level.Value / 1024, 3) & " GB "
         Else
             spacehog_value.Text = Spacehog_level.Value & " MB "
         End If
@@ -300,7 +300,7 @@ L0:
             Spacehog_level.Maximum = 10240
             Left_slide.Text = "1 GB"
             Right_slide.Text = "10 GB"
-            spacehog_value.Text = CStr(Math.Round(Spacehog_level.Value / 1024, 3)) & " GB "
+            spacehog_value.Text = Math.Round(Spacehog_level.Value / 1024, 3) & " GB "
         End If
     End Sub
 
